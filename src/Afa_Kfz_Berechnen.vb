@@ -102,4 +102,21 @@ Module Afa_Kfz_Berechnen
             MsgBox("Fehler: " & ex.Message)
         End Try
     End Sub
+    ''' <summary>
+    ''' Rundet wert auf die angegebene Zahl von Nachkommastellen, bei 5 von der Null weg (Euro-Beträge).
+    ''' </summary>
+    Public Sub runden(ByRef wert As Double, ByVal stellen As Integer)
+        wert = Math.Round(CDec(wert), stellen, MidpointRounding.AwayFromZero)
+    End Sub
+    ''' <summary>
+    ''' Zinstage von "von" bis "bis" nach der 30/360-Methode: jeder volle Monat zählt 30 Tage, der letzte
+    ''' Tag eines Monats zählt als 30., so dass z.B. 28.02. bis 31.12. 300 Tage (10 Monate) ergibt.
+    ''' </summary>
+    Public Sub ZinstagePANGV(ByVal von As Date, ByVal bis As Date, ByRef tage As Integer)
+        Dim Tag1 As Integer = DateAndTime.Day(von)
+        Dim Tag2 As Integer = DateAndTime.Day(bis)
+        If DateAndTime.Day(DateAdd(DateInterval.Day, 1, von)) = 1 Then Tag1 = 30
+        If DateAndTime.Day(DateAdd(DateInterval.Day, 1, bis)) = 1 Then Tag2 = 30
+        tage = (DateAndTime.Year(bis) - DateAndTime.Year(von)) * 360 + (DateAndTime.Month(bis) - DateAndTime.Month(von)) * 30 + Tag2 - Tag1
+    End Sub
 End Module

@@ -254,7 +254,7 @@ Partial Public Class Form1
                     End
                 ElseIf reply = MsgBoxResult.Yes Then
                     Try
-                        System.Diagnostics.Process.Start("http://www.verlag.example")
+                        Process.Start("http://www.verlag.example")
                         End
 
                     Catch ex As Exception
@@ -398,8 +398,16 @@ Partial Public Class Form1
         SendKeys.Send("^(V)")
     End Sub
 
-    Private Sub HilfeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HilfeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HilfeToolStripMenuItem.Click
         My.Computer.Keyboard.SendKeys("{F1}", True)
+    End Sub
+
+    Private Sub Verlagsseite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImpressumToolStripMenuItem.Click, NutzungsbestimmungenToolStripMenuItem.Click, UpdateToolStripMenuItem1.Click
+        Try
+            Process.Start("http://www.verlag.example")
+        Catch ex As Exception
+            MsgBox("Fehler: " & ex.Message)
+        End Try
     End Sub
 
     Private Sub ToolStripButtonNeu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonNeu.Click

@@ -24,7 +24,7 @@ Partial Public Class Form1
     ''' tb and wertalt are shared fields. The LostFocus handlers compare against the value stored
     ''' here.
     ''' </summary>
-    Private Sub TextBox_gotfocus(sender As Object, e As EventArgs) Handles USt_Proz.GotFocus, Afa.GotFocus, Kosten_oVSt.GotFocus, Kosten_mVSt.GotFocus, Entfernung.GotFocus, N_Tage.GotFocus, BLP.GotFocus, Umsatzsteuersatz.GotFocus, ND.GotFocus, AK.GotFocus, Vorst_AK.GotFocus, EP.GotFocus, USt_pauschal.GotFocus
+    Private Sub TextBox_gotfocus(sender As Object, e As EventArgs) Handles AK_Datum.GotFocus, USt_Proz.GotFocus, Afa.GotFocus, Kosten_oVSt.GotFocus, Kosten_mVSt.GotFocus, Entfernung.GotFocus, N_Tage.GotFocus, BLP.GotFocus, Umsatzsteuersatz.GotFocus, ND.GotFocus, AK.GotFocus, Vorst_AK.GotFocus, EP.GotFocus, USt_pauschal.GotFocus
             tb = CType(sender, TextBox)
             wertalt = tb.Text
     End Sub
@@ -161,6 +161,32 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    Private Sub Drucken_Ergebnistableau_Click(sender As Object, e As EventArgs) Handles ErgebnistableauToolStripMenuItem2.Click, DruckenToolStripMenuItem.Click
+        Druckformatierung()
+        drucken1()
+    End Sub
+    Private Sub Drucken_Eingabedaten_Click(sender As Object, e As EventArgs) Handles EingabedatenToolStripMenuItem2.Click
+        Druckformatierung()
+        drucken2()
+    End Sub
+    Private Sub Excel_Ergebnistableau_Click(sender As Object, e As EventArgs) Handles ErgebnistableauToolStripMenuItem1.Click
+        Exc_1()
+    End Sub
+    Private Sub Excel_Eingabedaten_Click(sender As Object, e As EventArgs) Handles EingabedatenToolStripMenuItem1.Click
+        Exc_2()
+    End Sub
+    Private Sub Pdf_Export_Click(sender As Object, e As EventArgs) Handles ErgebnistableauToolStripMenuItem.Click, EingabedatenToolStripMenuItem.Click
+        Try
+            Druckformatierung()
+            Dim fg As C1FlexGrid = fgG
+            If sender Is ErgebnistableauToolStripMenuItem Then fg = fgR
+            Dim pdf As New FlexPdfCreator(fg, docname, Fußzeile)
+            pdf.Save(0)
+        Catch ex As Exception
+            MsgBox("Fehler: " & ex.Message)
+        End Try
+    End Sub
+
     Private Sub BeendenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BeendenToolStripMenuItem.Click
         Dim res As Object
         ' Taking focus away from the current input fires its LostFocus or Leave handler first, so
@@ -255,6 +281,18 @@ Partial Public Class Form1
                 End If
             End If
             tooltip_Texte()
+        Catch ex As Exception
+            TTs.Text = "Fehler: " & ex.Message
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Hält den Kostenzeitraum passend zu den Nutzungsmonaten (Combo10 - Combo9 = combo1.SelectedIndex),
+    ''' soweit er im Dezember endet.
+    ''' </summary>
+    Private Sub combo1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles combo1.SelectedIndexChanged
+        Try
+            If Combo9.SelectedIndex + combo1.SelectedIndex <= 11 Then Combo10.SelectedIndex = Combo9.SelectedIndex + combo1.SelectedIndex
         Catch ex As Exception
             TTs.Text = "Fehler: " & ex.Message
         End Try
