@@ -525,8 +525,6 @@ Partial Public Class Form1
                 TTs.BackColor = Color.Yellow
                 TTs.Text = ("Hinweis: Die Anzahl von " & N_Tage.Text & " Nutzungstagen ist für einen Zeitraum von " & combo1.Text & " Monaten relativ groß.")
             Else
-                TTs.Text = ""
-                TTs.BackColor = Color.Empty
                 N_Tage.BackColor = Color.Empty
             End If
             datok = True

@@ -16,13 +16,14 @@ Friend Module Bedienung
     Friend ReadOnly Öffnerprotokoll As String = If(Environment.GetEnvironmentVariable("XDG_OPEN_LOG"), "/tmp/xdg-open.log")
 
     ''' <summary>
-    ''' Zeigt das Formular, setzt die Grundeinstellungen wie beim ersten Start (Catch-Zweig von
-    ''' Form1_Load) und klickt auf Neu.
+    ''' Zeigt das Formular, setzt KeyPreview und die Grundeinstellungen wie beim ersten Start
+    ''' (Form1_Load mit seinem Catch-Zweig) und klickt auf Neu.
     ''' </summary>
     Friend Function Formular() As Prüfform
         Directory.CreateDirectory(appdatapath)
         Dim f As New Prüfform()
         f.Show()
+        f.KeyPreview = True
         f.Combo7.SelectedIndex = 1
         f.combo8.SelectedIndex = 0
         f.Umsatzsteuersatz.Value = 19
