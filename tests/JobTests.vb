@@ -167,6 +167,9 @@ Public Class JobTests
         Assert.Equal(9000.0 / 28000, f.fgR(53, 3))
         Assert.Equal(Math.Round(0.19 * 5000 * 9000.0 / 28000, 2), f.fgR(58, 4))
         Assert.Equal(20, f.fgR.Rows(40).Height)
+        f.TabControl1.SelectedTab = f.TabPage3
+        Eingeben(f.AK_Datum, f.AK_Datum.Text)
+        Assert.True(f.ErgBox.Visible)
     End Sub
 
     <Fact>
