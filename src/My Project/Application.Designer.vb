@@ -2,7 +2,6 @@
 ' Startdatei des Visual Basic-Anwendungsframeworks: Form1 ist das Hauptformular.
 '------------------------------------------------------------------------------
 
-
 Namespace My
 
     Partial Friend Class MyApplication

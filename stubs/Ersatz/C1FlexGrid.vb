@@ -196,19 +196,11 @@ Namespace Global.C1.Win.C1FlexGrid
             End Set
         End Property
 
-        ' Einträge der Form Name{Schlüssel:Wert;...}
+        ' Einträge der Form Name{BackColor:Farbe;}
         Public WriteOnly Property StyleInfo As String
             Set(value As String)
-                For Each m As Match In Regex.Matches(value, "(\w+)\{([^}]*)\}")
-                    Dim stil As CellStyle = Styles.Add(m.Groups(1).Value)
-                    For Each eintrag As Match In Regex.Matches(m.Groups(2).Value, "(\w+):([^;]*);")
-                        Dim wert As String = eintrag.Groups(2).Value
-                        Select Case eintrag.Groups(1).Value
-                            Case "Format" : stil.Format = wert
-                            Case "WordWrap" : stil.WordWrap = CBool(wert)
-                            Case "BackColor" : stil.BackColor = Color.FromName(wert)
-                        End Select
-                    Next
+                For Each m As Match In Regex.Matches(value, "(\w+)\{BackColor:(\w+);\}")
+                    Styles.Add(m.Groups(1).Value).BackColor = Color.FromName(m.Groups(2).Value)
                 Next
             End Set
         End Property
