@@ -5,4 +5,4 @@ cd "$(dirname "$0")"
 . .ci/setup
 dotnet build src -v q -nologo
 exe=src/bin/Debug/net48/KfzEigenverbrauch.exe
-if [ -n "${DISPLAY:-}" ]; then exec mono "$exe"; else exec xvfb-run -a -s "-screen 0 1280x1024x24" mono "$exe"; fi
+if [ -n "${DISPLAY:-}" ]; then exec mono "$exe"; else exec xvfb-run -a -s "-noreset -screen 0 1280x1024x24" mono "$exe"; fi
