@@ -49,7 +49,7 @@ Public Class JobTests
         psi.EnvironmentVariables("XDG_CONFIG_HOME") = ordner
         Using p As System.Diagnostics.Process = System.Diagnostics.Process.Start(psi)
             ' Ja auf die Frage "Update prüfen ?"
-            Ausgabe("xdotool", "search --sync --name ""Update pr"" windowfocus --sync %1 key Return")
+            Ausgabe("timeout", "60 xdotool search --sync --name ""Update pr"" windowfocus --sync %1 key Return")
             Assert.True(p.WaitForExit(60000))
         End Using
         Assert.Equal({"http://www.verlag.example"}, Neue_Zeilen(vorher))
