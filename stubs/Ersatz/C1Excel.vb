@@ -65,46 +65,31 @@ Namespace Global.C1.C1Excel
             _blatt = blatt
         End Sub
 
-        Public Property Landscape As Boolean
-            Get
-                Return _blatt.PrintSetup.Landscape
-            End Get
+        Public WriteOnly Property Landscape As Boolean
             Set(value As Boolean)
                 _blatt.PrintSetup.Landscape = value
             End Set
         End Property
 
-        Public Property MarginTop As Double
-            Get
-                Return _blatt.GetMargin(MarginType.TopMargin)
-            End Get
+        Public WriteOnly Property MarginTop As Double
             Set(value As Double)
                 _blatt.SetMargin(MarginType.TopMargin, value)
             End Set
         End Property
 
-        Public Property MarginBottom As Double
-            Get
-                Return _blatt.GetMargin(MarginType.BottomMargin)
-            End Get
+        Public WriteOnly Property MarginBottom As Double
             Set(value As Double)
                 _blatt.SetMargin(MarginType.BottomMargin, value)
             End Set
         End Property
 
-        Public Property MarginHeader As Double
-            Get
-                Return _blatt.PrintSetup.HeaderMargin
-            End Get
+        Public WriteOnly Property MarginHeader As Double
             Set(value As Double)
                 _blatt.PrintSetup.HeaderMargin = value
             End Set
         End Property
 
-        Public Property MarginFooter As Double
-            Get
-                Return _blatt.PrintSetup.FooterMargin
-            End Get
+        Public WriteOnly Property MarginFooter As Double
             Set(value As Double)
                 _blatt.PrintSetup.FooterMargin = value
             End Set

@@ -144,7 +144,15 @@ Namespace Global.C1.Win.C1FlexGrid
 
     Public Class Druckeinstellungen
         Public ReadOnly Property PrintDocument As New PrintDocument()
-        Public ReadOnly Property PrintPreviewDialog As New PrintPreviewDialog()
+        Private _vorschau As PrintPreviewDialog
+
+        ' Erst beim Drucken angelegt: nur fgR und fgG werden gedruckt.
+        Public ReadOnly Property PrintPreviewDialog As PrintPreviewDialog
+            Get
+                If _vorschau Is Nothing Then _vorschau = New PrintPreviewDialog()
+                Return _vorschau
+            End Get
+        End Property
         Public Property HeaderFont As Font
     End Class
 
