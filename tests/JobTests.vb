@@ -94,7 +94,7 @@ Public Class JobTests
         Beispiel_Fahrtenbuch(f)
         f.combo2.SelectedIndex = 1
         f.CheckBox1.Checked = True
-        Eingeben(f.USt_pauschal, "70")
+        Eingeben(f.USt_pauschal, "0")
         Eingeben(f.Vorst_AK, "1234,5")
         Eingeben(f.ND, "60")
         Dialog(Sub() f.SpeichernUnterToolStripMenuItem1.PerformClick(), Datei(pfad))
@@ -116,7 +116,7 @@ Public Class JobTests
     Public Sub Grundeinstellungen_werden_in_dateiVerwaltung_gespeichert()
         Eingeben(f.Umsatzsteuersatz, "16")
         Eingeben(f.EP, "0,38")
-        f.combo5.SelectedIndex = 1
+        f.combo5.SelectedIndex = 0
         f.Combo7.SelectedIndex = 0
         f.combo8.SelectedIndex = 1
         f.Combo11.SelectedIndex = 1
@@ -124,7 +124,9 @@ Public Class JobTests
         ' so liest Form1_Load die Einstellungen zurück
         Using g As New Form1()
             g.fgVW.LoadGrid(dateiVerwaltung, C1.Win.C1FlexGrid.FileFormatEnum.Binary, C1.Win.C1FlexGrid.FileFlags.AsDisplayed)
-            Assert.Equal({16S, 1, 0.38, 0, 1, 1}, Enumerable.Range(1, 6).Select(Function(r) g.fgVW(r, 2)).ToArray())
+            Assert.Equal(New Object() {"16", "0", "0,38", "0", "1", "1"}, Enumerable.Range(1, 6).Select(Function(r) g.fgVW(r, 2)).ToArray())
+            ' die Prüfung auf leere Zellen in Form1_Load: eine gespeicherte 0 ist nicht leer
+            Assert.False(g.fgVW(2, 2) = Nothing)
         End Using
     End Sub
 

@@ -3,7 +3,6 @@
 ' speichert und lädt sie, druckt sie und schreibt sie als .xls (über NPOI).
 Imports System.ComponentModel
 Imports System.Drawing.Printing
-Imports System.Globalization
 Imports System.IO
 Imports System.Text.RegularExpressions
 Imports NPOI.HSSF.UserModel
@@ -160,7 +159,7 @@ Namespace Global.C1.Win.C1FlexGrid
         Inherits ScrollableControl
         Implements ISupportInitialize
 
-        Private Const Kennung As String = "Tabelle/1"
+        Private Const Kennung As String = "Tabelle/2"
         Private ReadOnly _zellen As New Dictionary(Of Point, Object)
         Friend ReadOnly Zellstile As New Dictionary(Of Point, CellStyle)
         Private _auswahl As Rectangle
@@ -414,8 +413,10 @@ Namespace Global.C1.Win.C1FlexGrid
 
         '#################### Dateien ####################
 
+        ' Jede Zelle wird mit ihrem angezeigten Text gespeichert (FileFlags.AsDisplayed, das alle Aufrufer
+        ' übergeben) und als String geladen; eine leere Zelle bleibt nach dem Laden Nothing.
         Public Sub SaveGrid(fileName As String, format As FileFormatEnum, flags As FileFlags)
-            If format <> FileFormatEnum.Binary Then Throw New NotSupportedException("Nicht unterstütztes Dateiformat: " & format)
+            Dateiart_Prüfen(format, flags)
             Using w As New BinaryWriter(File.Create(fileName))
                 w.Write(Kennung)
                 w.Write(Rows.Count)
@@ -425,19 +426,13 @@ Namespace Global.C1.Win.C1FlexGrid
                 For Each zelle As KeyValuePair(Of Point, Object) In belegt
                     w.Write(zelle.Key.Y)
                     w.Write(zelle.Key.X)
-                    ' Der Typ bleibt erhalten, damit Zahlen nach dem Laden Zahlen sind.
-                    w.Write(CInt(Type.GetTypeCode(zelle.Value.GetType())))
-                    If TypeOf zelle.Value Is Double Then
-                        w.Write(CDbl(zelle.Value).ToString("R", CultureInfo.InvariantCulture))
-                    Else
-                        w.Write(Convert.ToString(zelle.Value, CultureInfo.InvariantCulture))
-                    End If
+                    w.Write(Anzeige(zelle.Key.Y, zelle.Key.X))
                 Next
             End Using
         End Sub
 
         Public Sub LoadGrid(fileName As String, format As FileFormatEnum, flags As FileFlags)
-            If format <> FileFormatEnum.Binary Then Throw New NotSupportedException("Nicht unterstütztes Dateiformat: " & format)
+            Dateiart_Prüfen(format, flags)
             Using r As New BinaryReader(File.OpenRead(fileName))
                 If r.ReadString() <> Kennung Then Throw New InvalidDataException("Keine Tabellendatei: " & fileName)
                 Clear()
@@ -446,10 +441,13 @@ Namespace Global.C1.Win.C1FlexGrid
                 For n As Integer = 1 To r.ReadInt32()
                     Dim zeile As Integer = r.ReadInt32()
                     Dim spalte As Integer = r.ReadInt32()
-                    Dim typ As TypeCode = CType(r.ReadInt32(), TypeCode)
-                    Me(zeile, spalte) = Convert.ChangeType(r.ReadString(), typ, CultureInfo.InvariantCulture)
+                    Me(zeile, spalte) = r.ReadString()
                 Next
             End Using
+        End Sub
+
+        Private Shared Sub Dateiart_Prüfen(format As FileFormatEnum, flags As FileFlags)
+            If format <> FileFormatEnum.Binary OrElse (flags And FileFlags.AsDisplayed) = 0 Then Throw New NotSupportedException("Nicht unterstützte Dateiart: " & format & ", " & flags)
         End Sub
 
         ' Excel 97-2003 (.xls): ohne feste Zeilen und Spalten, Zahlen als Zahlen
