@@ -215,6 +215,7 @@ Partial Public Class Form1
                 EP.Value = fgVW(3, 2)
                 Combo7.SelectedIndex = CByte(fgVW(4, 2))
                 combo8.SelectedIndex = CByte(fgVW(5, 2))
+                Combo11.SelectedIndex = CByte(fgVW(6, 2))
                 ' These checks run after the assignments, so an empty cell is overridden with its
                 ' default. An empty cell passed to CByte has already produced index 0.
                 If fgVW(1, 2) = Nothing Then
