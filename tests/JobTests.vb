@@ -51,6 +51,9 @@ Public Class JobTests
             ' Ja auf die Frage "Update prüfen ?"
             Ausgabe("timeout", "60 xdotool search --sync --name ""Update pr"" windowfocus --sync %1 key Return")
             Assert.True(p.WaitForExit(60000))
+            ' Das Programm endet schon beim Drücken; danach gilt die Eingabetaste beim X-Server noch als
+            ' gedrückt und wiederholt sich in jedes spätere Fenster, bis sie losgelassen wird.
+            Ausgabe("xdotool", "keyup Return")
         End Using
         Assert.Equal({"http://www.verlag.example"}, Neue_Zeilen(vorher))
         Assert.True(Directory.Exists(Path.Combine(ordner, "Kfz-Rechner")))
