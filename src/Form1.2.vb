@@ -73,6 +73,8 @@ Partial Public Class Form1
             End If
             If antwort = MsgBoxResult.Yes Then
                 speichern()
+                ' A cancelled or failed save leaves datenänderung set, so the form stays open.
+                If datenänderung Then e.Cancel = True
             End If
         End If
     End Sub

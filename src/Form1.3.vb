@@ -344,8 +344,8 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Moving focus to the toolbar first commits any field still being edited, so the change flag
-    ''' is current. Answering No discards the changes. A successful save also closes the form. A
-    ''' failed save keeps the flag set.
+    ''' is current. Answering No discards the changes. A cancelled or failed save keeps the flag
+    ''' set, and the callers then do not empty the form.
     ''' </summary>
     Private Sub Änderungscheck()
         Try
@@ -356,9 +356,8 @@ Partial Public Class Form1
                     datenänderung = False
                 ElseIf msg = MsgBoxResult.Yes Then
                     speichern()
-                    If datok Then
+                    If Not datenänderung Then
                         datenänderung = False
-                        Me.Close()
                     Else
                         Exit Sub
                     End If
@@ -413,18 +412,18 @@ Partial Public Class Form1
 
     Private Sub ToolStripButtonNeu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonNeu.Click
         Änderungscheck()
-        leeren()
+        If Not datenänderung Then leeren()
     End Sub
 
     Private Sub NeuToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NeuToolStripMenuItem.Click
         Änderungscheck()
-        leeren()
+        If Not datenänderung Then leeren()
     End Sub
 
 
     ''' <summary>
-    ''' Shared Leave handler for the numeric fields. An empty field becomes "0" so CDbl does not
-    ''' throw.
+    ''' Shared Leave handler for the numeric fields. An empty field or old value becomes "0" so
+    ''' CDbl does not throw.
     ''' </summary>
     Private Sub TextBox_Leave_Zahl(ByVal sender As Object, ByVal e As System.EventArgs) Handles USt_Proz.Leave, Afa.Leave, Kosten_oVSt.Leave, Kosten_mVSt.Leave, Entfernung.Leave, N_Tage.Leave, BLP.Leave, Umsatzsteuersatz.Leave, ND.Leave, AK.Leave, Vorst_AK.Leave, EP.Leave, USt_pauschal.Leave
         Try

@@ -67,6 +67,20 @@ Public Class JobTests
         Assert.False(f.CheckBox1.Checked)
         Assert.Equal(0.0, f.BLP.Value)
         Assert.Equal("Kfz-Rechner " & Programmname, f.Text)
+
+        ' Ja: scheitert das Speichern, bleiben die Eingaben; gelingt es, wird geleert und das Formular bleibt offen
+        Dim pfad As String = Path.Combine(ordner, "neu", "n.Kfz")
+        Directory.CreateDirectory(Path.GetDirectoryName(pfad))
+        Dialog(Sub() f.SpeichernUnterToolStripMenuItem1.PerformClick(), Datei(pfad))
+        Eingeben(f.BLP, "2000")
+        Directory.Delete(Path.GetDirectoryName(pfad), True)
+        Dialog(Sub() f.ToolStripButtonNeu.PerformClick(), Knopf(DialogResult.Yes))
+        Assert.Equal(2000.0, f.BLP.Value)
+        Directory.CreateDirectory(Path.GetDirectoryName(pfad))
+        Assert.Equal("Speichern", Dialog(Sub() f.NeuToolStripMenuItem.PerformClick(), Knopf(DialogResult.Yes)))
+        Assert.True(File.Exists(pfad))
+        Assert.False(f.IsDisposed)
+        Assert.Equal(0.0, f.BLP.Value)
     End Sub
 
     <Fact>
@@ -255,6 +269,15 @@ Public Class JobTests
         Assert.Equal("Speichern", Dialog(Sub() f.Close(), Knopf(DialogResult.Cancel)))
         Assert.False(f.IsDisposed)
         Assert.True(f.Visible)
+
+        ' Ja, aber das Speichern scheitert: das Formular bleibt offen
+        Dim pfad As String = Path.Combine(ordner, "zu", "z.Kfz")
+        Directory.CreateDirectory(Path.GetDirectoryName(pfad))
+        Dialog(Sub() f.SpeichernUnterToolStripMenuItem1.PerformClick(), Datei(pfad))
+        Directory.Delete(Path.GetDirectoryName(pfad), True)
+        f.CheckBox1.Checked = False
+        Assert.Equal("Speichern", Dialog(Sub() f.Close(), Knopf(DialogResult.Yes)))
+        Assert.False(f.IsDisposed)
     End Sub
 
     <Fact>
