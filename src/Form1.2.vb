@@ -157,29 +157,29 @@ Partial Public Class Form1
 
 
                 BLP.Value = EG(1, 2)
-                ' Combo indices must lie between 0 and 255, because CByte throws otherwise. The
-                ' exception jumps to the Catch, and every later field stays as it was.
-                combo1.SelectedIndex = CByte(EG(2, 2))
+                ' CInt also takes the -1 of a combo saved without a selection, which loads as no
+                ' selection.
+                combo1.SelectedIndex = CInt(EG(2, 2))
                 N_Tage.Value = EG(3, 2)
                 Entfernung.Value = EG(4, 2)
-                combo2.SelectedIndex = CByte(EG(5, 2))
+                combo2.SelectedIndex = CInt(EG(5, 2))
                 Kosten_mVSt.Value = EG(6, 2)
                 Kosten_oVSt.Value = EG(7, 2)
                 Afa.Value = EG(8, 2)
-                combo3.SelectedIndex = CByte(EG(9, 2))
+                combo3.SelectedIndex = CInt(EG(9, 2))
                 km_Betrieb.Value = EG(10, 2)
                 km_Privat.Value = EG(11, 2)
                 km_Wohnung.Value = EG(12, 2)
                 USt_Proz.Value = EG(13, 2)
-                combo4.SelectedIndex = CByte(EG(14, 2))
-                combo6.SelectedIndex = CByte(EG(15, 2))
+                combo4.SelectedIndex = CInt(EG(14, 2))
+                combo6.SelectedIndex = CInt(EG(15, 2))
                 AK_Datum.Value = EG(16, 2)
                 AK.Value = EG(17, 2)
                 ND.Value = EG(18, 2)
                 CheckBox1.Checked = EG(19, 2)
                 Vorst_AK.Value = EG(20, 2)
-                Combo9.SelectedIndex = CByte(EG(21, 2))
-                Combo10.SelectedIndex = CByte(EG(22, 2))
+                Combo9.SelectedIndex = CInt(EG(21, 2))
+                Combo10.SelectedIndex = CInt(EG(22, 2))
                 ' Files without a value in row 23 fall back to 80.
                 If (EG(23, 2) <> Nothing) Then USt_pauschal.Value = EG(23, 2) Else USt_pauschal.Value = 80
                 ' Cleared only after all controls are filled, so a freshly loaded file counts as

@@ -211,13 +211,13 @@ Partial Public Class Form1
                 ' defaults.
                 fgVW.LoadGrid(dateiVerwaltung, FileFormatEnum.Binary, FileFlags.AsDisplayed)
                 Umsatzsteuersatz.Value = fgVW(1, 2)
-                combo5.SelectedIndex = CByte(fgVW(2, 2))
+                combo5.SelectedIndex = CInt(fgVW(2, 2))
                 EP.Value = fgVW(3, 2)
-                Combo7.SelectedIndex = CByte(fgVW(4, 2))
-                combo8.SelectedIndex = CByte(fgVW(5, 2))
-                Combo11.SelectedIndex = CByte(fgVW(6, 2))
+                Combo7.SelectedIndex = CInt(fgVW(4, 2))
+                combo8.SelectedIndex = CInt(fgVW(5, 2))
+                Combo11.SelectedIndex = CInt(fgVW(6, 2))
                 ' These checks run after the assignments, so an empty cell is overridden with its
-                ' default. An empty cell passed to CByte has already produced index 0.
+                ' default. An empty cell passed to CInt has already produced index 0.
                 If fgVW(1, 2) = Nothing Then
                     Umsatzsteuersatz.Value = 19
                 End If

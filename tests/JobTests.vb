@@ -110,6 +110,8 @@ Public Class JobTests
         Dim pfad As String = Path.Combine(ordner, "c.Kfz")
         Beispiel_Fahrtenbuch(f)
         f.combo2.SelectedIndex = 1
+        ' ohne Auswahl gespeichert (-1)
+        f.combo3.SelectedIndex = -1
         f.CheckBox1.Checked = True
         Eingeben(f.USt_pauschal, "0")
         Eingeben(f.Vorst_AK, "1234,5")
