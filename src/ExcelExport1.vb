@@ -17,9 +17,10 @@ Module ExcelExport1
             Try
                 version = False
                 ' Any failure retries under Excel_Speicherort plus "_1", "_2" and so on, so the
-                ' retry names do not come from the passed Speicherort.
+                ' retry names do not come from the passed Speicherort. After "_10" the error goes
+                ' to the caller.
                 fg.SaveExcel(Speicherort & ".xls", FileFlags.SaveMergedRanges)
-            Catch
+            Catch When Versuche < 10
                 version = True
                 Versuche = Versuche + 1
                 Speicherort = Excel_Speicherort & "_" & Versuche

@@ -47,6 +47,8 @@ Public Class FlexPdfCreator
                         startRow = r + 1
                     End If
                 Next r
+                ' calculate next start col
+                startCol = c + 1
             End If
 
         Next c
@@ -71,10 +73,10 @@ Public Class FlexPdfCreator
                 Try
                     existDatei = False
                     ' If saving or opening fails, both are retried under Excel_Speicherort plus
-                    ' "_1", "_2" and so on.
+                    ' "_1", "_2" and so on; after "_10" the error goes to the Catch below.
                     pdf.Save(dateiname & ".pdf")
                     Process.Start(dateiname & ".pdf")
-                Catch ex As Exception
+                Catch ex As Exception When versuch < 10
                     existDatei = True
                     versuch = versuch + 1
                     dateiname = Excel_Speicherort & "_" & versuch
@@ -170,6 +172,9 @@ Public Class FlexPdfCreator
 
         ' draw the screenshot from the flexgrid into the pdf
         pdf.DrawImage(img, rcImage)
+        Kopf.Dispose()
+        Fuß.Dispose()
+        sf.Dispose()
     End Sub
 
 

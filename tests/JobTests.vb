@@ -248,6 +248,20 @@ Public Class JobTests
                 Assert.Equal(1, blatt.PaneInformation.HorizontalSplitPosition)
             End Using
         Next
+        Ohne_Zielordner(f.ErgebnistableauToolStripMenuItem1)
+    End Sub
+
+    ' Ein Zielordner, den es nicht gibt: der Export endet mit einer Meldung, statt endlos neue Namen zu versuchen.
+    Private Sub Ohne_Zielordner(eintrag As ToolStripMenuItem)
+        Dim vorher As String = Excel_Speicherort
+        Excel_Speicherort = Path.Combine(ordner, "fehlt", "Kfz-Rechner")
+        Try
+            Dim zeilen As Integer = Protokollzeilen()
+            Assert.NotNull(Dialog(Sub() eintrag.PerformClick(), Knopf(DialogResult.OK)))
+            Assert.Empty(Neue_Zeilen(zeilen))
+        Finally
+            Excel_Speicherort = vorher
+        End Try
     End Sub
 
     <Fact>
@@ -262,6 +276,13 @@ Public Class JobTests
             Assert.Contains("Kfz-Rechner", text)
             Assert.Contains(Fußtext, text)
         Next
+        ' Spalte 2 mit "*" begrenzt den ersten Block: die zweite Seite zeigt nur die Spalten 3 und 4
+        f.fgR.Cols(2).UserData = "*"
+        f.ErgebnistableauToolStripMenuItem.PerformClick()
+        Dim bilder As String() = Ausgabe("pdfimages", "-list """ & Excel_Speicherort & ".pdf""").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        Dim breiten As String() = bilder.Skip(2).Select(Function(z) z.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)(3)).ToArray()
+        Assert.Equal({f.fgR.CreateImage(1, 1, 1, 2).Width.ToString(), f.fgR.CreateImage(1, 3, 1, 4).Width.ToString()}, breiten)
+        Ohne_Zielordner(f.ErgebnistableauToolStripMenuItem)
     End Sub
 
     <Fact>
