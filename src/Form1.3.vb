@@ -431,6 +431,7 @@ Partial Public Class Form1
             If tb.Text = "" Then
                 tb.Text = "0"
             End If
+            If wertalt = "" Then wertalt = "0"
             ' The comparison is numeric, so reformatting alone, such as "5" to "5,00", does not
             ' mark a change. Only a real value change marks the data dirty and hides the result.
             If CDbl(wertalt) <> CDbl(tb.Text) Then

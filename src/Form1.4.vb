@@ -10,8 +10,10 @@ Partial Public Class Form1
         Try
             tb = CType(sender, TextBox)
             If tb.Text = "" Then tb.Text = "0"
+            If wertalt = "" Then wertalt = "0"
             ' Compared as numbers, so changing only the formatting of the same value does not
-            ' count as a change. An empty field was set to "0" above so CDbl does not fail on it.
+            ' count as a change. An empty field or old value was set to "0" above so CDbl does not
+            ' fail on it.
             If CDbl(wertalt) <> CDbl(tb.Text) Then
                 datenänderung = True
                 Ausblenden()

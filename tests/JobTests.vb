@@ -212,6 +212,24 @@ Public Class JobTests
         Assert.False(f.ErgBox.Visible)
         Assert.False(f.PDF_Export.Enabled)
         Assert.Equal(180.0 * 0 * 2, f.km_Wohnung.Value)
+
+        ' ein beim Betreten leeres Feld bekommt einen Wert, dann wird es verlassen (Leave) ...
+        Berechnen(f)
+        f.BLP.Text = ""
+        Eingeben(f.BLP, "30000")
+        Assert.False(f.ErgBox.Visible)
+        Assert.Equal("", f.TTs.Text)
+        ' ... oder ein anderes Fenster bekommt den Fokus (nur LostFocus)
+        Berechnen(f)
+        f.BLP.Text = ""
+        Fokus(f.BLP)
+        f.BLP.Text = "31000"
+        Using g As New Form()
+            g.Show()
+            Fokus(g)
+        End Using
+        Assert.False(f.ErgBox.Visible)
+        Assert.Equal("", f.TTs.Text)
     End Sub
 
     <Fact>
