@@ -141,7 +141,7 @@ Partial Public Class Form1
                 ' 8, so Mid starts at 5 and yields ".Kfz".
                 neu = Mid(neu, Len(neu) - 3, 4) 'Dateiendung herausfinden.
 
-                If neu <> ".Kfz" Then ' Nur Dateien mit dieser Endung lassen wir zu.
+                If LCase(neu) <> ".kfz" Then ' Nur Dateien mit dieser Endung lassen wir zu.
                     TTs.Text = "Kein zulässiger Dateityp. Nur Dateien mit der Endung .Kfz sind zulässig."
                     ' The light red background marks the rejected file. It is reset on the next
                     ' accepted one.

@@ -109,9 +109,9 @@ Partial Public Class Form1
                 For i = 21 To 36
                     fgR.Rows(i).Height = 0
                 Next
-                ' Also hides the heading row 47 of the cost block, not just the depreciation rows.
+                ' Hides only the depreciation rows; the cost block from its heading row 47 on stays.
                 If CheckBox1.Checked Then
-                    For i = 40 To 47
+                    For i = 40 To 46
                         fgR.Rows(i).Height = 0
                     Next
                 End If

@@ -126,7 +126,8 @@ Public Class RegelTests
         Assert.False(f.GroupBox5.Enabled)
         Berechnen(f)
         Assert.True(f.ErgBox.Visible, f.TTs.Text)
-        Assert.All(Enumerable.Range(40, 8), Sub(r) Assert.Equal(0, f.fgR.Rows(r).Height))
+        Assert.All(Enumerable.Range(40, 7), Sub(r) Assert.Equal(0, f.fgR.Rows(r).Height))
+        Assert.Equal(20, f.fgR.Rows(47).Height)
         Assert.Null(f.fgR(45, 3))
         Assert.Equal(4000.0, f.fgR(51, 2))
     End Sub
