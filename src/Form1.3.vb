@@ -356,11 +356,6 @@ Partial Public Class Form1
                     datenänderung = False
                 ElseIf msg = MsgBoxResult.Yes Then
                     speichern()
-                    If Not datenänderung Then
-                        datenänderung = False
-                    Else
-                        Exit Sub
-                    End If
                 End If
             End If
         Catch ex As Exception
