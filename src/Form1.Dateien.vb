@@ -24,7 +24,7 @@ Partial Public Class Form1
                 ' SaveGrid here, in speichernunter and LoadGrid in öffnen all take the same two
                 ' flag values. Keep them identical, or files written by one cannot be read back by
                 ' the other.
-                EG.SaveGrid(SaveFileDialog1.FileName, 1 + 2, 4 + 2 + 2)
+                EG.SaveGrid(SaveFileDialog1.FileName, FileFormatEnum.Binary, FileFlags.AsDisplayed)
                 datenänderung = False
             Else
                 ' Empties the dialog so no earlier file name is offered.
@@ -43,7 +43,7 @@ Partial Public Class Form1
 
             If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
 
-                EG.SaveGrid(SaveFileDialog1.FileName, 1 + 2, 4 + 2 + 2)
+                EG.SaveGrid(SaveFileDialog1.FileName, FileFormatEnum.Binary, FileFlags.AsDisplayed)
                 Dateiname = SaveFileDialog1.FileName
                 Me.Text = "Kfz-Rechner " & Programmname & "     " & Dateiname
                 TTs.Text = Dateiname
@@ -120,7 +120,7 @@ Partial Public Class Form1
             ' The fgVW settings go to dateiVerwaltung, not the chosen file. Since speichernunter
             ' calls this before showing its dialog, they are written even if the dialog is
             ' cancelled.
-            fgVW.SaveGrid(dateiVerwaltung, 1 + 2, 4 + 2 + 2)
+            fgVW.SaveGrid(dateiVerwaltung, FileFormatEnum.Binary, FileFlags.AsDisplayed)
         Catch ex As Exception
             TTs.Text = "Fehler: " & ex.Message
         End Try
@@ -145,12 +145,12 @@ Partial Public Class Form1
                     TTs.Text = "Kein zulässiger Dateityp. Nur Dateien mit der Endung .Kfz sind zulässig."
                     ' The light red background marks the rejected file. It is reset on the next
                     ' accepted one.
-                    TTs.BackColor = Color.FromArgb(255, 160, 122)
+                    TTs.BackColor = Color.LightSalmon
                     Exit Sub
                 End If
                 TTs.BackColor = Nothing
 
-                EG.LoadGrid(OpenFileDialog1.FileName, 1 + 2, 4 + 2 + 2)
+                EG.LoadGrid(OpenFileDialog1.FileName, FileFormatEnum.Binary, FileFlags.AsDisplayed)
                 Dateiname = OpenFileDialog1.FileName
                 Me.Text = "Kfz-Rechner " & Programmname & "     " & Dateiname
                 TTs.Text = Dateiname

@@ -137,7 +137,7 @@ Partial Public Class Form1
             ' assigned, for example by Druckformatierung.
             Kopfzeile = docname
             ' Kopfzeile is passed both as document name and as page header.
-            fgR.PrintGrid(Kopfzeile, CType(16, PrintGridFlags), Kopfzeile, Fußzeile)
+            fgR.PrintGrid(Kopfzeile, PrintGridFlags.ShowPreviewDialog, Kopfzeile, Fußzeile)
         Catch ex As Exception
             MsgBox("Fehler: " & ex.Message)
         End Try
@@ -157,7 +157,7 @@ Partial Public Class Form1
                 .Landscape = False
             End With
             Kopfzeile = docname
-            fgG.PrintGrid(Kopfzeile, CType(16, PrintGridFlags), Kopfzeile, Fußzeile)
+            fgG.PrintGrid(Kopfzeile, PrintGridFlags.ShowPreviewDialog, Kopfzeile, Fußzeile)
         Catch ex As Exception
             MsgBox("Fehler: " & ex.Message)
         End Try
@@ -401,9 +401,9 @@ Partial Public Class Form1
             ' Example: index 11 gives 12 months and a limit of 360 days.
             If (combo1.SelectedIndex + 1) * 30 < N_Tage.Value Then
                 TabControl1.SelectedIndex = 0
-                TTs.BackColor = Color.FromArgb(255, 160, 122)
+                TTs.BackColor = Color.LightSalmon
                 TTs.Text = "Die Anzahl der Tage ist im Vergleich zur Nutzungsdauer in Monaten zu groß."
-                N_Tage.BackColor = Color.FromArgb(255, 160, 122)
+                N_Tage.BackColor = Color.LightSalmon
                 N_Tage.Focus()
                 Exit Sub
             Else
@@ -419,9 +419,9 @@ Partial Public Class Form1
             Vgl = Combo10.SelectedIndex - Combo9.SelectedIndex
             If Vgl <> combo1.SelectedIndex Then
                 TabControl1.SelectedIndex = 0
-                TTs.BackColor = Color.FromArgb(255, 160, 122)
+                TTs.BackColor = Color.LightSalmon
                 TTs.Text = "Das Zeitintervall stimmt nicht überein mit der Anzahl der Monate bei den Angaben zu 1%-Methode"
-                Combo10.BackColor = Color.FromArgb(255, 160, 122)
+                Combo10.BackColor = Color.LightSalmon
                 Exit Sub
             Else
                 TTs.Text = ""
@@ -434,9 +434,9 @@ Partial Public Class Form1
             ' which lands in the Catch with datok still False.
             If CheckBox1.Checked = False And combo4.SelectedIndex = 2 And Year(AK_Datum.Value) = CInt(combo6.Text) And Combo9.SelectedIndex + 1 < Month(AK_Datum.Value) Then
                 TabControl1.SelectedIndex = 0
-                TTs.BackColor = Color.FromArgb(255, 160, 122)
+                TTs.BackColor = Color.LightSalmon
                 TTs.Text = "Der erste Monat darf nicht vor dem Anschaffungsdatum (=" & AK_Datum.Text & ") liegen !"
-                Combo9.BackColor = Color.FromArgb(255, 160, 122)
+                Combo9.BackColor = Color.LightSalmon
                 Exit Sub
             Else
                 TTs.Text = ""
@@ -447,7 +447,7 @@ Partial Public Class Form1
             If combo4.SelectedIndex > 0 Then
                 If Geskost.Value = 0 Then
                     TabControl1.SelectedIndex = 0
-                    TTs.BackColor = Color.FromArgb(255, 160, 122)
+                    TTs.BackColor = Color.LightSalmon
                     TTs.Text = "Sie müssen Kfz-Kosten eingeben !"
                     Exit Sub
                 Else
@@ -461,8 +461,8 @@ Partial Public Class Form1
                 ' combo6.Text is converted to a number for this comparison.
                 If Year(AK_Datum.Value) > combo6.Text Then
                     TabControl1.SelectedIndex = 1
-                    AK_Datum.BackColor = Color.FromArgb(255, 160, 122)
-                    TTs.BackColor = Color.FromArgb(255, 160, 122)
+                    AK_Datum.BackColor = Color.LightSalmon
+                    TTs.BackColor = Color.LightSalmon
                     TTs.Text = "Das Anschaffungsjahr darf nicht nach dem Ende des Wirtschaftsjahres liegen."
                     Exit Sub
                 Else
@@ -473,8 +473,8 @@ Partial Public Class Form1
 
                 If ND.Value = 0 And AK.Value <> 0 Then
                     TabControl1.SelectedIndex = 1
-                    AK.BackColor = Color.FromArgb(255, 160, 122)
-                    TTs.BackColor = Color.FromArgb(255, 160, 122)
+                    AK.BackColor = Color.LightSalmon
+                    TTs.BackColor = Color.LightSalmon
                     TTs.Text = "Sie haben AfA eingetragen und Anschaffungskosten von 0. Das ist nicht möglich."
                     Exit Sub
                 Else
@@ -485,8 +485,8 @@ Partial Public Class Form1
 
                 If ND.Value = 0 And Afa.Value <> 0 Then
                     TabControl1.SelectedIndex = 1
-                    ND.BackColor = Color.FromArgb(255, 160, 122)
-                    TTs.BackColor = Color.FromArgb(255, 160, 122)
+                    ND.BackColor = Color.LightSalmon
+                    TTs.BackColor = Color.LightSalmon
                     TTs.Text = "Geben Sie die AfA-Nutzungsdauer gem. AfA-Tabelle in Monaten ein." & vbCr & _
                                "Bei Neu-Kfz : 72 Monate" & vbCr & _
                                "Bei gebrauchten Kfz einen geringeren Zeitraum." & vbCr & _
@@ -500,7 +500,7 @@ Partial Public Class Form1
 
                 If km_Summe.Value = 0 Then
                     TabControl1.SelectedIndex = 1
-                    TTs.BackColor = Color.FromArgb(255, 160, 122)
+                    TTs.BackColor = Color.LightSalmon
                     TTs.Text = "Sie müssen die Fahr-Kilometer eingeben."
                     Exit Sub
                 Else

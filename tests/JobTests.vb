@@ -198,7 +198,7 @@ Public Class JobTests
         Eingeben(f.N_Tage, "400")
         Berechnen(f)
         Assert.Equal("Die Anzahl der Tage ist im Vergleich zur Nutzungsdauer in Monaten zu groß.", f.TTs.Text)
-        Assert.Equal(Color.FromArgb(255, 160, 122), f.TTs.BackColor)
+        Assert.Equal(Color.LightSalmon, f.TTs.BackColor)
         Assert.False(f.ErgBox.Visible)
     End Sub
 

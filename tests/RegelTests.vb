@@ -7,7 +7,7 @@ Public Class RegelTests
     Implements IDisposable
 
     Private ReadOnly f As Prüfform = Formular()
-    Private Shared ReadOnly Rot As Color = Color.FromArgb(255, 160, 122)
+    Private Shared ReadOnly Rot As Color = Color.LightSalmon
 
     Public Sub Dispose() Implements IDisposable.Dispose
         f.Dispose()
