@@ -5,8 +5,6 @@ Imports C1.C1Pdf
 ''' every page.
 ''' </summary>
 Public Class FlexPdfCreator
-    Dim y As New SaveFileDialog
-    Dim dateiname As String = ""
     Dim Headline As String
     Dim Fuß_Zeile As String
     Public Sub New(ByVal flex As C1.Win.C1FlexGrid.C1FlexGrid, ByVal Überschrift As String, ByVal Fuß_Text As String)
@@ -101,7 +99,6 @@ Public Class FlexPdfCreator
         Dim linha_Kopf As RectangleF = New RectangleF(70, 10, 500, 30) '  Bounding rectangle for long string
         Dim linha_Fuß As Rectangle = New Rectangle(70, 750, 500, 20) '  Bounding rectangle for long string
 
-        Dim long_string As String = "Some long string to be rendered into a small rectangle. "
         Dim sf As New StringFormat()
         ' horizontal and vertical alignement of the string in Reportline reactangle
         sf.Alignment = StringAlignment.Center
@@ -133,7 +130,7 @@ Public Class FlexPdfCreator
             ' fits, zoom is 0.5; blocks that fit stay at 1.
             If txL < 1 OrElse txH < 1 Then
                 ' use smallest level as default
-                _zoom = CSng(Math.Min(txL, txH) * 1.0)
+                _zoom = Math.Min(txL, txH)
             End If
         End If
 

@@ -120,7 +120,7 @@ Partial Public Class Form1
     Private Sub drucken1()
         Try
             Dim pds As PrintDocument = fgR.PrintParameters.PrintDocument
-            Dim prform As Form = CType(fgR.PrintParameters.PrintPreviewDialog, Form)
+            Dim prform As Form = fgR.PrintParameters.PrintPreviewDialog
             prform.Text = "Kfz-Rechner"
             prform.StartPosition = FormStartPosition.Manual
             prform.WindowState = FormWindowState.Maximized
@@ -145,7 +145,7 @@ Partial Public Class Form1
     Private Sub drucken2()
         Try
             Dim pds1 As PrintDocument = fgG.PrintParameters.PrintDocument
-            Dim prform1 As Form = CType(fgG.PrintParameters.PrintPreviewDialog, Form)
+            Dim prform1 As Form = fgG.PrintParameters.PrintPreviewDialog
             prform1.Text = "Kfz-Rechner"
             prform1.StartPosition = FormStartPosition.Manual
             prform1.WindowState = FormWindowState.Maximized
