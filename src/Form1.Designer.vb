@@ -12,22 +12,22 @@ Partial Class Form1
         Me.ToolStripButtonNeu = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButtonSpeichern = New System.Windows.Forms.ToolStripButton()
         Me.Berechnen = New System.Windows.Forms.ToolStripButton()
-        Me.p = New System.Windows.Forms.ToolStripSplitButton()
-        Me.ErgebnistableauToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.EingabedatenToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripDrucken = New System.Windows.Forms.ToolStripSplitButton()
+        Me.DruckenErgebnistableauToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.DruckenEingabedatenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripExcel = New System.Windows.Forms.ToolStripSplitButton()
-        Me.ErgebnistableauToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.EingabedatenToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ExcelErgebnistableauToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ExcelEingabedatenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.PDF_Export = New System.Windows.Forms.ToolStripSplitButton()
-        Me.ErgebnistableauToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.EingabedatenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PdfErgebnistableauToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PdfEingabedatenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.DateiToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.NeuToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ÖffnenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.SpeichernToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SpeichernUnterToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.SpeichernUnterToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.DruckenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.BeendenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -35,14 +35,14 @@ Partial Class Form1
         Me.RückgängigToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
         Me.AusschneidenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.KopierenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.EinfügenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.FragezeichenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.HilfeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ImpressumToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.NutzungsbestimmungenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.UpdateToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.UpdateToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.UpdatePrüfenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.sst = New System.Windows.Forms.StatusStrip()
         Me.TTs = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
@@ -148,7 +148,7 @@ Partial Class Form1
         Me.Combo7 = New System.Windows.Forms.ComboBox()
         Me.EP = New C1.Win.C1Input.C1TextBox()
         Me.Label48 = New System.Windows.Forms.Label()
-        Me.larrr = New System.Windows.Forms.Label()
+        Me.Label_EP = New System.Windows.Forms.Label()
         Me.Label38 = New System.Windows.Forms.Label()
         Me.combo5 = New System.Windows.Forms.ComboBox()
         Me.Label36 = New System.Windows.Forms.Label()
@@ -210,7 +210,7 @@ Partial Class Form1
         Me.ToolStrip1.BackgroundImage = CType(resources.GetObject("ToolStrip1.BackgroundImage"), System.Drawing.Image)
         Me.ToolStrip1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.ToolStrip1.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButtonNeu, Me.ToolStripButtonSpeichern, Me.Berechnen, Me.p, Me.ToolStripExcel, Me.PDF_Export})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButtonNeu, Me.ToolStripButtonSpeichern, Me.Berechnen, Me.ToolStripDrucken, Me.ToolStripExcel, Me.PDF_Export})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 24)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.Size = New System.Drawing.Size(1020, 27)
@@ -252,36 +252,36 @@ Partial Class Form1
         Me.Berechnen.Size = New System.Drawing.Size(87, 24)
         Me.Berechnen.Text = "Berechnen"
         '
-        'p
+        'ToolStripDrucken
         '
-        Me.p.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
-        Me.p.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.p.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ErgebnistableauToolStripMenuItem2, Me.EingabedatenToolStripMenuItem2})
-        Me.p.Image = CType(resources.GetObject("p.Image"), System.Drawing.Image)
-        Me.p.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        Me.p.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.p.Margin = New System.Windows.Forms.Padding(10, 1, 0, 2)
-        Me.p.Name = "p"
-        Me.p.Size = New System.Drawing.Size(87, 24)
-        Me.p.Text = "Drucken"
+        Me.ToolStripDrucken.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
+        Me.ToolStripDrucken.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.ToolStripDrucken.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DruckenErgebnistableauToolStripMenuItem, Me.DruckenEingabedatenToolStripMenuItem})
+        Me.ToolStripDrucken.Image = CType(resources.GetObject("ToolStripDrucken.Image"), System.Drawing.Image)
+        Me.ToolStripDrucken.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.ToolStripDrucken.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripDrucken.Margin = New System.Windows.Forms.Padding(10, 1, 0, 2)
+        Me.ToolStripDrucken.Name = "ToolStripDrucken"
+        Me.ToolStripDrucken.Size = New System.Drawing.Size(87, 24)
+        Me.ToolStripDrucken.Text = "Drucken"
         '
-        'ErgebnistableauToolStripMenuItem2
+        'DruckenErgebnistableauToolStripMenuItem
         '
-        Me.ErgebnistableauToolStripMenuItem2.Name = "ErgebnistableauToolStripMenuItem2"
-        Me.ErgebnistableauToolStripMenuItem2.Size = New System.Drawing.Size(158, 22)
-        Me.ErgebnistableauToolStripMenuItem2.Text = "Ergebnistableau"
+        Me.DruckenErgebnistableauToolStripMenuItem.Name = "DruckenErgebnistableauToolStripMenuItem"
+        Me.DruckenErgebnistableauToolStripMenuItem.Size = New System.Drawing.Size(158, 22)
+        Me.DruckenErgebnistableauToolStripMenuItem.Text = "Ergebnistableau"
         '
-        'EingabedatenToolStripMenuItem2
+        'DruckenEingabedatenToolStripMenuItem
         '
-        Me.EingabedatenToolStripMenuItem2.Name = "EingabedatenToolStripMenuItem2"
-        Me.EingabedatenToolStripMenuItem2.Size = New System.Drawing.Size(158, 22)
-        Me.EingabedatenToolStripMenuItem2.Text = "Eingabedaten"
+        Me.DruckenEingabedatenToolStripMenuItem.Name = "DruckenEingabedatenToolStripMenuItem"
+        Me.DruckenEingabedatenToolStripMenuItem.Size = New System.Drawing.Size(158, 22)
+        Me.DruckenEingabedatenToolStripMenuItem.Text = "Eingabedaten"
         '
         'ToolStripExcel
         '
         Me.ToolStripExcel.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
         Me.ToolStripExcel.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.ToolStripExcel.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ErgebnistableauToolStripMenuItem1, Me.EingabedatenToolStripMenuItem1})
+        Me.ToolStripExcel.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ExcelErgebnistableauToolStripMenuItem, Me.ExcelEingabedatenToolStripMenuItem})
         Me.ToolStripExcel.Image = CType(resources.GetObject("ToolStripExcel.Image"), System.Drawing.Image)
         Me.ToolStripExcel.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.ToolStripExcel.ImageTransparentColor = System.Drawing.Color.Magenta
@@ -290,22 +290,22 @@ Partial Class Form1
         Me.ToolStripExcel.Size = New System.Drawing.Size(103, 24)
         Me.ToolStripExcel.Text = "Excel-Export"
         '
-        'ErgebnistableauToolStripMenuItem1
+        'ExcelErgebnistableauToolStripMenuItem
         '
-        Me.ErgebnistableauToolStripMenuItem1.Name = "ErgebnistableauToolStripMenuItem1"
-        Me.ErgebnistableauToolStripMenuItem1.Size = New System.Drawing.Size(158, 22)
-        Me.ErgebnistableauToolStripMenuItem1.Text = "Ergebnistableau"
+        Me.ExcelErgebnistableauToolStripMenuItem.Name = "ExcelErgebnistableauToolStripMenuItem"
+        Me.ExcelErgebnistableauToolStripMenuItem.Size = New System.Drawing.Size(158, 22)
+        Me.ExcelErgebnistableauToolStripMenuItem.Text = "Ergebnistableau"
         '
-        'EingabedatenToolStripMenuItem1
+        'ExcelEingabedatenToolStripMenuItem
         '
-        Me.EingabedatenToolStripMenuItem1.Name = "EingabedatenToolStripMenuItem1"
-        Me.EingabedatenToolStripMenuItem1.Size = New System.Drawing.Size(158, 22)
-        Me.EingabedatenToolStripMenuItem1.Text = "Eingabedaten"
+        Me.ExcelEingabedatenToolStripMenuItem.Name = "ExcelEingabedatenToolStripMenuItem"
+        Me.ExcelEingabedatenToolStripMenuItem.Size = New System.Drawing.Size(158, 22)
+        Me.ExcelEingabedatenToolStripMenuItem.Text = "Eingabedaten"
         '
         'PDF_Export
         '
         Me.PDF_Export.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
-        Me.PDF_Export.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ErgebnistableauToolStripMenuItem, Me.EingabedatenToolStripMenuItem})
+        Me.PDF_Export.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PdfErgebnistableauToolStripMenuItem, Me.PdfEingabedatenToolStripMenuItem})
         Me.PDF_Export.Image = CType(resources.GetObject("PDF_Export.Image"), System.Drawing.Image)
         Me.PDF_Export.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.PDF_Export.ImageTransparentColor = System.Drawing.Color.Magenta
@@ -314,34 +314,34 @@ Partial Class Form1
         Me.PDF_Export.Size = New System.Drawing.Size(99, 24)
         Me.PDF_Export.Text = "Pdf-Export"
         '
-        'ErgebnistableauToolStripMenuItem
+        'PdfErgebnistableauToolStripMenuItem
         '
-        Me.ErgebnistableauToolStripMenuItem.Name = "ErgebnistableauToolStripMenuItem"
-        Me.ErgebnistableauToolStripMenuItem.Size = New System.Drawing.Size(158, 22)
-        Me.ErgebnistableauToolStripMenuItem.Text = "Ergebnistableau"
+        Me.PdfErgebnistableauToolStripMenuItem.Name = "PdfErgebnistableauToolStripMenuItem"
+        Me.PdfErgebnistableauToolStripMenuItem.Size = New System.Drawing.Size(158, 22)
+        Me.PdfErgebnistableauToolStripMenuItem.Text = "Ergebnistableau"
         '
-        'EingabedatenToolStripMenuItem
+        'PdfEingabedatenToolStripMenuItem
         '
-        Me.EingabedatenToolStripMenuItem.Name = "EingabedatenToolStripMenuItem"
-        Me.EingabedatenToolStripMenuItem.Size = New System.Drawing.Size(158, 22)
-        Me.EingabedatenToolStripMenuItem.Text = "Eingabedaten"
+        Me.PdfEingabedatenToolStripMenuItem.Name = "PdfEingabedatenToolStripMenuItem"
+        Me.PdfEingabedatenToolStripMenuItem.Size = New System.Drawing.Size(158, 22)
+        Me.PdfEingabedatenToolStripMenuItem.Text = "Eingabedaten"
         '
         'MenuStrip1
         '
         Me.MenuStrip1.BackColor = System.Drawing.Color.FromArgb(CType(CType(208, Byte), Integer), CType(CType(223, Byte), Integer), CType(CType(226, Byte), Integer))
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.BearbeitenToolStripMenuItem, Me.ToolStripMenuItem2, Me.UpdateToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DateiToolStripMenuItem, Me.BearbeitenToolStripMenuItem, Me.FragezeichenToolStripMenuItem, Me.UpdateToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1020, 24)
         Me.MenuStrip1.TabIndex = 102
         Me.MenuStrip1.Text = "MenuStrip1"
         '
-        'ToolStripMenuItem1
+        'DateiToolStripMenuItem
         '
-        Me.ToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NeuToolStripMenuItem, Me.ÖffnenToolStripMenuItem, Me.ToolStripSeparator1, Me.SpeichernUnterToolStripMenuItem, Me.SpeichernUnterToolStripMenuItem1, Me.ToolStripSeparator2, Me.DruckenToolStripMenuItem, Me.BeendenToolStripMenuItem})
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(46, 20)
-        Me.ToolStripMenuItem1.Text = "Datei"
+        Me.DateiToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NeuToolStripMenuItem, Me.ÖffnenToolStripMenuItem, Me.ToolStripSeparator1, Me.SpeichernToolStripMenuItem, Me.SpeichernUnterToolStripMenuItem, Me.ToolStripSeparator2, Me.DruckenToolStripMenuItem, Me.BeendenToolStripMenuItem})
+        Me.DateiToolStripMenuItem.Name = "DateiToolStripMenuItem"
+        Me.DateiToolStripMenuItem.Size = New System.Drawing.Size(46, 20)
+        Me.DateiToolStripMenuItem.Text = "Datei"
         '
         'NeuToolStripMenuItem
         '
@@ -362,21 +362,21 @@ Partial Class Form1
         Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
         Me.ToolStripSeparator1.Size = New System.Drawing.Size(228, 6)
         '
+        'SpeichernToolStripMenuItem
+        '
+        Me.SpeichernToolStripMenuItem.Name = "SpeichernToolStripMenuItem"
+        Me.SpeichernToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
+        Me.SpeichernToolStripMenuItem.Size = New System.Drawing.Size(231, 22)
+        Me.SpeichernToolStripMenuItem.Text = "Speichern"
+        '
         'SpeichernUnterToolStripMenuItem
         '
         Me.SpeichernUnterToolStripMenuItem.Name = "SpeichernUnterToolStripMenuItem"
-        Me.SpeichernUnterToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
-        Me.SpeichernUnterToolStripMenuItem.Size = New System.Drawing.Size(231, 22)
-        Me.SpeichernUnterToolStripMenuItem.Text = "Speichern"
-        '
-        'SpeichernUnterToolStripMenuItem1
-        '
-        Me.SpeichernUnterToolStripMenuItem1.Name = "SpeichernUnterToolStripMenuItem1"
-        Me.SpeichernUnterToolStripMenuItem1.ShortcutKeyDisplayString = "Strg+S+Shift"
-        Me.SpeichernUnterToolStripMenuItem1.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
+        Me.SpeichernUnterToolStripMenuItem.ShortcutKeyDisplayString = "Strg+S+Shift"
+        Me.SpeichernUnterToolStripMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
             Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
-        Me.SpeichernUnterToolStripMenuItem1.Size = New System.Drawing.Size(231, 22)
-        Me.SpeichernUnterToolStripMenuItem1.Text = "Speichern unter"
+        Me.SpeichernUnterToolStripMenuItem.Size = New System.Drawing.Size(231, 22)
+        Me.SpeichernUnterToolStripMenuItem.Text = "Speichern unter"
         '
         'ToolStripSeparator2
         '
@@ -398,7 +398,7 @@ Partial Class Form1
         '
         'BearbeitenToolStripMenuItem
         '
-        Me.BearbeitenToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RückgängigToolStripMenuItem, Me.ToolStripSeparator3, Me.AusschneidenToolStripMenuItem, Me.ToolStripMenuItem4, Me.EinfügenToolStripMenuItem})
+        Me.BearbeitenToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RückgängigToolStripMenuItem, Me.ToolStripSeparator3, Me.AusschneidenToolStripMenuItem, Me.KopierenToolStripMenuItem, Me.EinfügenToolStripMenuItem})
         Me.BearbeitenToolStripMenuItem.Name = "BearbeitenToolStripMenuItem"
         Me.BearbeitenToolStripMenuItem.Size = New System.Drawing.Size(75, 20)
         Me.BearbeitenToolStripMenuItem.Text = "Bearbeiten"
@@ -422,12 +422,12 @@ Partial Class Form1
         Me.AusschneidenToolStripMenuItem.Size = New System.Drawing.Size(191, 22)
         Me.AusschneidenToolStripMenuItem.Text = "Ausschneiden"
         '
-        'ToolStripMenuItem4
+        'KopierenToolStripMenuItem
         '
-        Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
-        Me.ToolStripMenuItem4.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
-        Me.ToolStripMenuItem4.Size = New System.Drawing.Size(191, 22)
-        Me.ToolStripMenuItem4.Text = "Kopieren"
+        Me.KopierenToolStripMenuItem.Name = "KopierenToolStripMenuItem"
+        Me.KopierenToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
+        Me.KopierenToolStripMenuItem.Size = New System.Drawing.Size(191, 22)
+        Me.KopierenToolStripMenuItem.Text = "Kopieren"
         '
         'EinfügenToolStripMenuItem
         '
@@ -436,12 +436,12 @@ Partial Class Form1
         Me.EinfügenToolStripMenuItem.Size = New System.Drawing.Size(191, 22)
         Me.EinfügenToolStripMenuItem.Text = "Einfügen"
         '
-        'ToolStripMenuItem2
+        'FragezeichenToolStripMenuItem
         '
-        Me.ToolStripMenuItem2.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HilfeToolStripMenuItem, Me.ImpressumToolStripMenuItem, Me.NutzungsbestimmungenToolStripMenuItem})
-        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(24, 20)
-        Me.ToolStripMenuItem2.Text = "?"
+        Me.FragezeichenToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HilfeToolStripMenuItem, Me.ImpressumToolStripMenuItem, Me.NutzungsbestimmungenToolStripMenuItem})
+        Me.FragezeichenToolStripMenuItem.Name = "FragezeichenToolStripMenuItem"
+        Me.FragezeichenToolStripMenuItem.Size = New System.Drawing.Size(24, 20)
+        Me.FragezeichenToolStripMenuItem.Text = "?"
         '
         'HilfeToolStripMenuItem
         '
@@ -464,16 +464,16 @@ Partial Class Form1
         '
         'UpdateToolStripMenuItem
         '
-        Me.UpdateToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.UpdateToolStripMenuItem1})
+        Me.UpdateToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.UpdatePrüfenToolStripMenuItem})
         Me.UpdateToolStripMenuItem.Name = "UpdateToolStripMenuItem"
         Me.UpdateToolStripMenuItem.Size = New System.Drawing.Size(105, 20)
         Me.UpdateToolStripMenuItem.Text = "Update-Prüfung"
         '
-        'UpdateToolStripMenuItem1
+        'UpdatePrüfenToolStripMenuItem
         '
-        Me.UpdateToolStripMenuItem1.Name = "UpdateToolStripMenuItem1"
-        Me.UpdateToolStripMenuItem1.Size = New System.Drawing.Size(677, 22)
-        Me.UpdateToolStripMenuItem1.Text = "Dieses Programm wird regelmäßig überarbeitet. Prüfen Sie hier durch anklicken, ob" & _
+        Me.UpdatePrüfenToolStripMenuItem.Name = "UpdatePrüfenToolStripMenuItem"
+        Me.UpdatePrüfenToolStripMenuItem.Size = New System.Drawing.Size(677, 22)
+        Me.UpdatePrüfenToolStripMenuItem.Text = "Dieses Programm wird regelmäßig überarbeitet. Prüfen Sie hier durch anklicken, ob" & _
             " Sie die aktuelle Version nutzen."
         '
         'sst
@@ -1718,7 +1718,7 @@ Partial Class Form1
         Me.GroupBox4.Controls.Add(Me.Combo7)
         Me.GroupBox4.Controls.Add(Me.EP)
         Me.GroupBox4.Controls.Add(Me.Label48)
-        Me.GroupBox4.Controls.Add(Me.larrr)
+        Me.GroupBox4.Controls.Add(Me.Label_EP)
         Me.GroupBox4.Controls.Add(Me.Label38)
         Me.GroupBox4.Controls.Add(Me.combo5)
         Me.GroupBox4.Controls.Add(Me.Label36)
@@ -1830,16 +1830,16 @@ Partial Class Form1
         Me.Label48.TabIndex = 89
         Me.Label48.Text = "€/km"
         '
-        'larrr
+        'Label_EP
         '
-        Me.larrr.AutoSize = True
-        Me.larrr.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.larrr.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.larrr.Location = New System.Drawing.Point(6, 80)
-        Me.larrr.Name = "larrr"
-        Me.larrr.Size = New System.Drawing.Size(114, 13)
-        Me.larrr.TabIndex = 88
-        Me.larrr.Text = "Entfernungspauschale"
+        Me.Label_EP.AutoSize = True
+        Me.Label_EP.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label_EP.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label_EP.Location = New System.Drawing.Point(6, 80)
+        Me.Label_EP.Name = "Label_EP"
+        Me.Label_EP.Size = New System.Drawing.Size(114, 13)
+        Me.Label_EP.TabIndex = 88
+        Me.Label_EP.Text = "Entfernungspauschale"
         '
         'Label38
         '

@@ -163,25 +163,25 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub Drucken_Ergebnistableau_Click(sender As Object, e As EventArgs) Handles ErgebnistableauToolStripMenuItem2.Click, DruckenToolStripMenuItem.Click
+    Private Sub Drucken_Ergebnistableau_Click(sender As Object, e As EventArgs) Handles DruckenErgebnistableauToolStripMenuItem.Click, DruckenToolStripMenuItem.Click
         Druckformatierung()
         drucken1()
     End Sub
-    Private Sub Drucken_Eingabedaten_Click(sender As Object, e As EventArgs) Handles EingabedatenToolStripMenuItem2.Click
+    Private Sub Drucken_Eingabedaten_Click(sender As Object, e As EventArgs) Handles DruckenEingabedatenToolStripMenuItem.Click
         Druckformatierung()
         drucken2()
     End Sub
-    Private Sub Excel_Ergebnistableau_Click(sender As Object, e As EventArgs) Handles ErgebnistableauToolStripMenuItem1.Click
+    Private Sub Excel_Ergebnistableau_Click(sender As Object, e As EventArgs) Handles ExcelErgebnistableauToolStripMenuItem.Click
         Exc_1()
     End Sub
-    Private Sub Excel_Eingabedaten_Click(sender As Object, e As EventArgs) Handles EingabedatenToolStripMenuItem1.Click
+    Private Sub Excel_Eingabedaten_Click(sender As Object, e As EventArgs) Handles ExcelEingabedatenToolStripMenuItem.Click
         Exc_2()
     End Sub
-    Private Sub Pdf_Export_Click(sender As Object, e As EventArgs) Handles ErgebnistableauToolStripMenuItem.Click, EingabedatenToolStripMenuItem.Click
+    Private Sub Pdf_Export_Click(sender As Object, e As EventArgs) Handles PdfErgebnistableauToolStripMenuItem.Click, PdfEingabedatenToolStripMenuItem.Click
         Try
             Druckformatierung()
             Dim fg As C1FlexGrid = fgG
-            If sender Is ErgebnistableauToolStripMenuItem Then fg = fgR
+            If sender Is PdfErgebnistableauToolStripMenuItem Then fg = fgR
             Dim pdf As New FlexPdfCreator(fg, docname, Fußzeile)
             pdf.Save(0)
         Catch ex As Exception

@@ -56,7 +56,7 @@ Partial Class Form1
     Friend WithEvents Label46 As System.Windows.Forms.Label
     Friend WithEvents Vorst_AK As C1.Win.C1Input.C1TextBox
     Friend WithEvents Label47 As System.Windows.Forms.Label
-    Friend WithEvents larrr As System.Windows.Forms.Label
+    Friend WithEvents Label_EP As System.Windows.Forms.Label
     Friend WithEvents Label48 As System.Windows.Forms.Label
     Friend WithEvents EP As C1.Win.C1Input.C1TextBox
     Friend WithEvents Label49 As System.Windows.Forms.Label
@@ -70,9 +70,9 @@ Partial Class Form1
     Friend WithEvents Combo9 As System.Windows.Forms.ComboBox
     Friend WithEvents fgG As C1.Win.C1FlexGrid.C1FlexGrid
     Friend WithEvents PDF_Export As System.Windows.Forms.ToolStripSplitButton
-    Friend WithEvents ErgebnistableauToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents EingabedatenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PdfErgebnistableauToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PdfEingabedatenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripExcel As System.Windows.Forms.ToolStripSplitButton
-    Friend WithEvents ErgebnistableauToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents EingabedatenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExcelErgebnistableauToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExcelEingabedatenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 End Class

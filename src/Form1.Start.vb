@@ -317,7 +317,7 @@ Partial Public Class Form1
     Private Sub Ausblenden()
         Try
             ErgBox.Visible = False
-            p.Enabled = False
+            ToolStripDrucken.Enabled = False
             DruckenToolStripMenuItem.Enabled = False
             PDF_Export.Enabled = False
             ToolStripExcel.Enabled = False
@@ -331,7 +331,7 @@ Partial Public Class Form1
     Private Sub einblenden()
         Try
             ErgBox.Visible = True
-            p.Enabled = True
+            ToolStripDrucken.Enabled = True
             DruckenToolStripMenuItem.Enabled = True
             PDF_Export.Enabled = True
             ToolStripExcel.Enabled = True
@@ -381,7 +381,7 @@ Partial Public Class Form1
         SendKeys.Send("^(X)")
     End Sub
 
-    Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
+    Private Sub KopierenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KopierenToolStripMenuItem.Click
         SendKeys.Send("{home}")
         SendKeys.Send("+({end})")
         SendKeys.Send("^(C)")
@@ -397,7 +397,7 @@ Partial Public Class Form1
         My.Computer.Keyboard.SendKeys("{F1}", True)
     End Sub
 
-    Private Sub Verlagsseite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImpressumToolStripMenuItem.Click, NutzungsbestimmungenToolStripMenuItem.Click, UpdateToolStripMenuItem1.Click
+    Private Sub Verlagsseite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImpressumToolStripMenuItem.Click, NutzungsbestimmungenToolStripMenuItem.Click, UpdatePrüfenToolStripMenuItem.Click
         Try
             Process.Start("http://www.verlag.example")
         Catch ex As Exception

@@ -10,17 +10,17 @@ Partial Public Class Form1
     'Wird vom Windows Form-Designer benötigt.
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents p As System.Windows.Forms.ToolStripSplitButton
-    Friend WithEvents ErgebnistableauToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents EingabedatenToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripDrucken As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents DruckenErgebnistableauToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DruckenEingabedatenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents UpdateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents UpdateToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UpdatePrüfenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Label54 As System.Windows.Forms.Label
     Friend WithEvents USt_pauschal As C1.Win.C1Input.C1TextBox
     Friend WithEvents Label53 As System.Windows.Forms.Label
     Friend WithEvents Label55 As System.Windows.Forms.Label
     Friend WithEvents Combo11 As System.Windows.Forms.ComboBox
-    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FragezeichenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HilfeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ImpressumToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NutzungsbestimmungenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

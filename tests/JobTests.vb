@@ -71,7 +71,7 @@ Public Class JobTests
         ' Ja: scheitert das Speichern, bleiben die Eingaben; gelingt es, wird geleert und das Formular bleibt offen
         Dim pfad As String = Path.Combine(ordner, "neu", "n.Kfz")
         Directory.CreateDirectory(Path.GetDirectoryName(pfad))
-        Dialog(Sub() f.SpeichernUnterToolStripMenuItem1.PerformClick(), Datei(pfad))
+        Dialog(Sub() f.SpeichernUnterToolStripMenuItem.PerformClick(), Datei(pfad))
         Eingeben(f.BLP, "2000")
         Directory.Delete(Path.GetDirectoryName(pfad), True)
         Dialog(Sub() f.ToolStripButtonNeu.PerformClick(), Knopf(DialogResult.Yes))
@@ -87,7 +87,7 @@ Public Class JobTests
     Public Sub Speichern_unter_schreibt_Datei_und_Titel()
         Dim pfad As String = Path.Combine(ordner, "a.Kfz")
         Eingeben(f.BLP, "25000")
-        Assert.NotNull(Dialog(Sub() f.SpeichernUnterToolStripMenuItem1.PerformClick(), Datei(pfad)))
+        Assert.NotNull(Dialog(Sub() f.SpeichernUnterToolStripMenuItem.PerformClick(), Datei(pfad)))
         Assert.True(File.Exists(pfad))
         Assert.Equal("Kfz-Rechner " & Programmname & "     " & pfad, f.Text)
         Assert.Equal(pfad, f.TTs.Text)
@@ -116,7 +116,7 @@ Public Class JobTests
         Eingeben(f.USt_pauschal, "0")
         Eingeben(f.Vorst_AK, "1234,5")
         Eingeben(f.ND, "60")
-        Dialog(Sub() f.SpeichernUnterToolStripMenuItem1.PerformClick(), Datei(pfad))
+        Dialog(Sub() f.SpeichernUnterToolStripMenuItem.PerformClick(), Datei(pfad))
         Using g As Prüfform = Formular()
             Dialog(Sub() g.ÖffnenToolStripMenuItem.PerformClick(), Datei(pfad))
             For Each feld As C1.Win.C1Input.C1TextBox In {g.BLP, g.N_Tage, g.Entfernung, g.Kosten_mVSt, g.Kosten_oVSt, g.Afa, g.km_Betrieb, g.km_Privat, g.USt_Proz, g.AK_Datum, g.AK, g.ND, g.Vorst_AK, g.USt_pauschal}
@@ -236,7 +236,7 @@ Public Class JobTests
     Public Sub Drucken_zeigt_Vorschau_mit_Seiten()
         Beispiel_1Prozent()
         Berechnen(f)
-        For Each eintrag As Tuple(Of ToolStripMenuItem, C1.Win.C1FlexGrid.C1FlexGrid) In {Tuple.Create(f.ErgebnistableauToolStripMenuItem2, f.fgR), Tuple.Create(f.EingabedatenToolStripMenuItem2, f.fgG), Tuple.Create(f.DruckenToolStripMenuItem, f.fgR)}
+        For Each eintrag As Tuple(Of ToolStripMenuItem, C1.Win.C1FlexGrid.C1FlexGrid) In {Tuple.Create(f.DruckenErgebnistableauToolStripMenuItem, f.fgR), Tuple.Create(f.DruckenEingabedatenToolStripMenuItem, f.fgG), Tuple.Create(f.DruckenToolStripMenuItem, f.fgR)}
             Dim seiten As Integer = 0
             Dim zählen As Printing.PrintPageEventHandler = Sub(s, e) seiten += 1
             AddHandler eintrag.Item2.PrintParameters.PrintDocument.PrintPage, zählen
@@ -250,13 +250,13 @@ Public Class JobTests
     Public Sub Excel_Export_schreibt_xls_und_übergibt_sie_dem_Öffner()
         Beispiel_1Prozent()
         Berechnen(f)
-        For Each eintrag As ToolStripMenuItem In {f.ErgebnistableauToolStripMenuItem1, f.EingabedatenToolStripMenuItem1}
+        For Each eintrag As ToolStripMenuItem In {f.ExcelErgebnistableauToolStripMenuItem, f.ExcelEingabedatenToolStripMenuItem}
             Dim vorher As Integer = Protokollzeilen()
             eintrag.PerformClick()
             Assert.Equal({Excel_Speicherort & ".xls"}, Neue_Zeilen(vorher))
             Using datei As FileStream = File.OpenRead(Excel_Speicherort & ".xls")
                 Dim blatt As NPOI.SS.UserModel.ISheet = New HSSFWorkbook(datei).GetSheetAt(0)
-                If eintrag Is f.ErgebnistableauToolStripMenuItem1 Then
+                If eintrag Is f.ExcelErgebnistableauToolStripMenuItem Then
                     Assert.Equal(4140.0, blatt.GetRow(2).GetCell(1).NumericCellValue)
                 Else
                     Assert.Equal(f.combo4.Text, blatt.GetRow(0).GetCell(0).StringCellValue)
@@ -266,7 +266,7 @@ Public Class JobTests
                 Assert.Equal(1, blatt.PaneInformation.HorizontalSplitPosition)
             End Using
         Next
-        Ohne_Zielordner(f.ErgebnistableauToolStripMenuItem1)
+        Ohne_Zielordner(f.ExcelErgebnistableauToolStripMenuItem)
     End Sub
 
     ' Ein Zielordner, den es nicht gibt: der Export endet mit einer Meldung, statt endlos neue Namen zu versuchen.
@@ -286,7 +286,7 @@ Public Class JobTests
     Public Sub Pdf_Export_schreibt_pdf_und_übergibt_sie_dem_Öffner()
         Beispiel_1Prozent()
         Berechnen(f)
-        For Each eintrag As ToolStripMenuItem In {f.ErgebnistableauToolStripMenuItem, f.EingabedatenToolStripMenuItem}
+        For Each eintrag As ToolStripMenuItem In {f.PdfErgebnistableauToolStripMenuItem, f.PdfEingabedatenToolStripMenuItem}
             Dim vorher As Integer = Protokollzeilen()
             eintrag.PerformClick()
             Assert.Equal({Excel_Speicherort & ".pdf"}, Neue_Zeilen(vorher))
@@ -296,11 +296,11 @@ Public Class JobTests
         Next
         ' Spalte 2 mit "*" begrenzt den ersten Block: die zweite Seite zeigt nur die Spalten 3 und 4
         f.fgR.Cols(2).UserData = "*"
-        f.ErgebnistableauToolStripMenuItem.PerformClick()
+        f.PdfErgebnistableauToolStripMenuItem.PerformClick()
         Dim bilder As String() = Ausgabe("pdfimages", "-list """ & Excel_Speicherort & ".pdf""").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
         Dim breiten As String() = bilder.Skip(2).Select(Function(z) z.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)(3)).ToArray()
         Assert.Equal({f.fgR.CreateImage(1, 1, 1, 2).Width.ToString(), f.fgR.CreateImage(1, 3, 1, 4).Width.ToString()}, breiten)
-        Ohne_Zielordner(f.ErgebnistableauToolStripMenuItem)
+        Ohne_Zielordner(f.PdfErgebnistableauToolStripMenuItem)
     End Sub
 
     <Fact>
@@ -314,7 +314,7 @@ Public Class JobTests
         ' Ja, aber das Speichern scheitert: das Formular bleibt offen
         Dim pfad As String = Path.Combine(ordner, "zu", "z.Kfz")
         Directory.CreateDirectory(Path.GetDirectoryName(pfad))
-        Dialog(Sub() f.SpeichernUnterToolStripMenuItem1.PerformClick(), Datei(pfad))
+        Dialog(Sub() f.SpeichernUnterToolStripMenuItem.PerformClick(), Datei(pfad))
         Directory.Delete(Path.GetDirectoryName(pfad), True)
         f.CheckBox1.Checked = False
         Assert.Equal("Speichern", Dialog(Sub() f.Close(), Knopf(DialogResult.Yes)))
@@ -346,7 +346,7 @@ Public Class JobTests
         Dim vorher As Integer = Protokollzeilen()
         f.ImpressumToolStripMenuItem.PerformClick()
         f.NutzungsbestimmungenToolStripMenuItem.PerformClick()
-        f.UpdateToolStripMenuItem1.PerformClick()
+        f.UpdatePrüfenToolStripMenuItem.PerformClick()
         Assert.Equal(Enumerable.Repeat("http://www.verlag.example", 3), Neue_Zeilen(vorher))
     End Sub
 End Class
